@@ -4,8 +4,9 @@ Public Class EnhancedPrintPreviewDialog
     Private Sub myPrintPreview_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
         Me.Location = Form1.centerForm(Me, Me.Location)
         Me.ShowIcon = False
-        If ShowCounter Then
-            Dim pptoolstrip As ToolStrip = DirectCast(Me.Controls(1), ToolStrip)
+        ' Mono's dialog holds a ToolBar there, not the stock ToolStrip; then the swap is skipped.
+        Dim pptoolstrip As ToolStrip = TryCast(Me.Controls(1), ToolStrip)
+        If ShowCounter AndAlso pptoolstrip IsNot Nothing Then
             Dim printbutton As ToolStripItem = pptoolstrip.Items("printToolStripButton")
             Dim counterbutton As ToolStripItem
             With printbutton

@@ -132,6 +132,12 @@ Public Class Form1
                     End If
                 End With
 
+                ' "Daten editierbar" in Optionen decides whether the loaded cells can be edited.
+                DataGridView1.ReadOnly = Not Telefonbuch
+                For Each c As DataGridViewColumn In DataGridView1.Columns
+                    c.ReadOnly = Not Telefonbuch
+                Next
+
                 ' Load disables these items, and they are enabled only after a file was read
                 ' without an error message.
                 SpeichernToolStripMenuItem.Enabled = True
@@ -615,6 +621,8 @@ Public Class Form1
                                         .WriteString(DataGridView1.Rows(i).Cells(2 + j).Value.ToString)
                                     End If
 
+                                Else
+                                    .WriteString(DataGridView1.Rows(i).Cells(2 + j).Value.ToString)
                                 End If
                                 .WriteEndElement()
 
