@@ -351,6 +351,7 @@ Public Class Form1
                     ElseIf Reader.Name = "number" Then
 
                     Write = 2
+                    AccountIndex = 0
 
                     ElseIf Reader.Name = "uniqueid" Then
 
@@ -545,9 +546,8 @@ Public Class Form1
             .InitialDirectory = "D:\"
             .Title = "Datei speichern"
             .FileName = "gs_phonebook.xml"
-            .ShowDialog()
 
-            If .FileName <> "" Then
+            If .ShowDialog() = DialogResult.OK And .FileName <> "" Then
 
                 Dim Encoding As New System.Text.UTF8Encoding
                 Dim WTR As New System.Xml.XmlTextWriter(.FileName, Encoding)

@@ -38,7 +38,7 @@ Module Module1
                 If frm Is f Then
                     found = True
                     Exit For
-                ElseIf Not allowMulti AndAlso frm.Name = f.Name Then
+                ElseIf Not allowMulti AndAlso frm.Name = f.Name AndAlso Not formsCollection.Contains(frm) Then
                     frm.Dispose()
                     Exit Sub
                 End If

@@ -21,6 +21,9 @@ Public Class SaveTests
         Dim f As Form1 = Main()
         Open(f, Data("grandstream.xml"), Grandstream)
         Assert.Equal({"Berg|Anna|0301111|1", "Berg|Anna|0171333|0", "Pizzeria||0305555|2"}, Save(f))
+
+        ' Abbrechen in the save dialog writes nothing and shows no message.
+        Click(f.SpeichernToolStripMenuItem, Sub(d) DirectCast(d.CancelButton, Button).PerformClick())
         f.Close()
     End Sub
 
