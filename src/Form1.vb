@@ -317,26 +317,26 @@ Public Class Form1
         Dim Reader As Xml.XmlReader
         Dim Write As Integer
         Dim count As Integer
-        Dim phonename As String
+        Dim MobileNumber As String
+        Dim lastname As String
         Dim firstname As String
-        Dim name As String
-        Dim Phone As String
-        Dim PhoneNumber As String
+        Dim RealName As String
+        Dim HomeNumber As String
         Dim WorkNumber As String
-        Dim AccountIndex As Integer
+        Dim NumberType As Integer
         Dim CounterNumbers As Integer
 
         Reader = New XmlTextReader(FileName)
         CType(Reader, XmlTextReader).XmlResolver = Nothing
         Write = 0
         count = 0
-        AccountIndex = 0
-        Phone = ""
-        phonename = ""
-        name = ""
-        PhoneNumber = ""
-        WorkNumber = ""
+        NumberType = 0
+        RealName = ""
+        MobileNumber = ""
         firstname = ""
+        HomeNumber = ""
+        WorkNumber = ""
+        lastname = ""
         CounterNumbers = 0
 
         Do While Reader.Read
@@ -351,7 +351,7 @@ Public Class Form1
                     ElseIf Reader.Name = "number" Then
 
                     Write = 2
-                    AccountIndex = 0
+                    NumberType = 0
 
                     ElseIf Reader.Name = "uniqueid" Then
 
@@ -371,19 +371,19 @@ Public Class Form1
 
                             If FBAnschluss = False Then
                                 If Write = 2 And Reader.Value = "mobile" Then
-                                    AccountIndex = 1
+                                    NumberType = 1
 
                                 End If
                                 If Write = 2 And Reader.Value = "home" Then
-                                    AccountIndex = 2
+                                    NumberType = 2
                                 End If
                                 If Write = 2 And Reader.Value = "work" Then
-                                    AccountIndex = 3
+                                    NumberType = 3
                                 End If
                             Else
                                 If Write = 2 And (Reader.Value = "mobile" Or Reader.Value = "home" Or Reader.Value = "work") Then
                                     CounterNumbers = CounterNumbers + 1
-                                    AccountIndex = 4
+                                    NumberType = 4
                                 End If
                             End If
                         End While
@@ -392,47 +392,46 @@ Public Class Form1
                 Case Xml.XmlNodeType.Text
 
                     If Write = 1 Then
-                        Phone = Reader.Value
-                        ' Split examples: "Anna" and "Berg,Anna" (no space) stay whole in name,
-                        ' and so does "Anna & Ben". "Berg, Anna" gives firstname "Berg" and name "
-                        ' Anna". "Anna Maria Berg" splits at the first space into name "Anna" and
-                        ' firstname "Maria Berg".
-                        If Phone.IndexOf(" ") = -1 Then
-                            name = Phone
-                        ElseIf Phone.IndexOf("&") <> -1 And Phone.IndexOf(",") = -1 Then
-                            name = Phone
-                        ElseIf Phone.IndexOf(",") <> -1 Then
-                            firstname = Phone.Substring(0, Phone.IndexOf(","))
-                            name = Phone.Substring(Phone.IndexOf(",") + 1)
+                        RealName = Reader.Value
+                        ' Split examples: "Anna" and "Berg,Anna" (no space) stay whole in
+                        ' firstname, and so does "Anna & Ben". "Berg, Anna" gives lastname "Berg"
+                        ' and firstname " Anna". "Anna Maria Berg" splits at the first space into
+                        ' firstname "Anna" and lastname "Maria Berg".
+                        If RealName.IndexOf(" ") = -1 Then
+                            firstname = RealName
+                        ElseIf RealName.IndexOf("&") <> -1 And RealName.IndexOf(",") = -1 Then
+                            firstname = RealName
+                        ElseIf RealName.IndexOf(",") <> -1 Then
+                            lastname = RealName.Substring(0, RealName.IndexOf(","))
+                            firstname = RealName.Substring(RealName.IndexOf(",") + 1)
                         Else
-                            Phone.IndexOf(" ")
-                            name = Phone.Substring(0, Phone.IndexOf(" "))
-                            firstname = Phone.Substring(Phone.IndexOf(" ") + 1)
+                            firstname = RealName.Substring(0, RealName.IndexOf(" "))
+                            lastname = RealName.Substring(RealName.IndexOf(" ") + 1)
                         End If
                     End If
 
                     If Write = 2 Then
                         If FBAnschluss = False Then
-                            If AccountIndex = 1 Then
-                                phonename = Reader.Value
+                            If NumberType = 1 Then
+                                MobileNumber = Reader.Value
                             End If
-                            If AccountIndex = 2 Then
-                                PhoneNumber = Reader.Value
+                            If NumberType = 2 Then
+                                HomeNumber = Reader.Value
                             End If
-                            If AccountIndex = 3 Then
+                            If NumberType = 3 Then
                                 WorkNumber = Reader.Value
                             End If
                         Else 'Fritzbox
                             ' With FBAnschluss, the first, second and third matching numbers go to
                             ' columns 2, 3 and 4. A fourth number is not stored.
-                            If AccountIndex = 4 And CounterNumbers = 1 Then
-                                PhoneNumber = Reader.Value
+                            If NumberType = 4 And CounterNumbers = 1 Then
+                                HomeNumber = Reader.Value
                             End If
-                            If AccountIndex = 4 And CounterNumbers = 2 Then
+                            If NumberType = 4 And CounterNumbers = 2 Then
                                 WorkNumber = Reader.Value
                             End If
-                            If AccountIndex = 4 And CounterNumbers = 3 Then
-                                phonename = Reader.Value
+                            If NumberType = 4 And CounterNumbers = 3 Then
+                                MobileNumber = Reader.Value
                             End If
                         End If
 
@@ -446,23 +445,23 @@ Public Class Form1
                         ' von eingebauten AB z. B. am Telefon. Ausgeschlossen werden
                         ' die Einträge "HD-Musik" und "HD-Sprache".
 
-                        If FBImport = True And (name = "HD-Musik" Or name = "HD-Sprache") Then
+                        If FBImport = True And (firstname = "HD-Musik" Or firstname = "HD-Sprache") Then
                             'Gerät muss raus: Nicht ausgeben
                         Else
-                            ' LTrim removes the space left in name after a comma split.
-                            DataGridView1.Rows.Add(LTrim(name), firstname, PhoneNumber, WorkNumber, phonename)
+                            ' LTrim removes the space left in firstname after a comma split.
+                            DataGridView1.Rows.Add(LTrim(firstname), lastname, HomeNumber, WorkNumber, MobileNumber)
                         End If
 
                         CounterNumbers = 0
                         Write = 0
-                        AccountIndex = 0
+                        NumberType = 0
                         count = count + 1
+                        lastname = ""
+                        RealName = ""
                         firstname = ""
-                        Phone = ""
-                        name = ""
-                        PhoneNumber = ""
+                        HomeNumber = ""
                         WorkNumber = ""
-                        phonename = ""
+                        MobileNumber = ""
                     End If
 
                 Case Else
