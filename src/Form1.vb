@@ -195,7 +195,7 @@ Public Class Form1
         Dim LastName As String
         Dim FirstName As String
         Dim PhoneNumber As String
-        Dim Bucketsize As Integer
+        Dim RowCount As Integer
         Dim Count As Integer
 
         Reader = New Xml.XmlTextReader(Filename)
@@ -204,7 +204,7 @@ Public Class Form1
         Write = 0
         Version = 0
         GXV = 0
-        Bucketsize = 0
+        RowCount = 0
         Count = 0
         LastName = ""
         FirstName = ""
@@ -270,13 +270,13 @@ Public Class Form1
                         ' A row is written only when accountindex text arrives, so a contact's
                         ' names and number must come before its accountindex. Fields that come
                         ' later go into the next row.
-                        Bucketsize = DataGridView1.RowCount
+                        RowCount = DataGridView1.RowCount
                         ' A contact with both names empty takes the names of the last row added.
                         ' For example, a second entry after "Anna"/"Berg" is shown under Anna
                         ' Berg.
-                        If FirstName = "" And LastName = "" And Bucketsize <> 0 Then
-                            FirstName = DataGridView1.Rows(Bucketsize - 1).Cells(0).Value.ToString
-                            LastName = DataGridView1.Rows(Bucketsize - 1).Cells(1).Value.ToString
+                        If FirstName = "" And LastName = "" And RowCount <> 0 Then
+                            FirstName = DataGridView1.Rows(RowCount - 1).Cells(0).Value.ToString
+                            LastName = DataGridView1.Rows(RowCount - 1).Cells(1).Value.ToString
                         End If
                         ' Column 3 holds the line, and the save writes it back as accountindex.
                         DataGridView1.Rows.Add(LTrim(FirstName), LastName, PhoneNumber, Reader.Value, "")
